@@ -126,14 +126,18 @@ Public Class RDX_Utils
         Dim memStream As MemoryStream = New MemoryStream
         Dim strWtr As New StreamWriter(memStream)
 
-        myXslTrans.Load(XmlReader.Create(Me.GetType.Assembly.GetManifestResourceStream("RDXDoc.aSa Template.xsl")))
+        Using xslReader As XmlReader = XmlReader.Create(Me.GetType.Assembly.GetManifestResourceStream("RDXDoc.aSa Template.xsl"), New XmlReaderSettings With {.CloseInput = True})
+            myXslTrans.Load(xslReader)
+        End Using
 
         ' For example, a key of 1.1 is passed to the stylesheet as "1.1".
         args.AddParam("RDXVer", "", CType(cboVersion.SelectedValue, Single).ToString)
 
         args.AddParam("CurrTime", "", Now.ToString)
 
-        myXslTrans.Transform(XmlReader.Create(GetXSDStream), args, strWtr)
+        Using xsdReader As XmlReader = XmlReader.Create(GetXSDStream, New XmlReaderSettings With {.CloseInput = True})
+            myXslTrans.Transform(xsdReader, args, strWtr)
+        End Using
 
         ' Flush before rewinding, or output still buffered in the writer would be missing from the
         ' string.
@@ -150,7 +154,7 @@ Public Class RDX_Utils
     Private Function GetXSDStream() As Stream
 
         If cboVersion.SelectedIndex < 0 Then
-            MsgBox("Please Select RDX Version", vbCritical, vbOKOnly)
+            MsgBox("Please Select RDX Version", vbCritical Or vbOKOnly)
             Return Nothing
         End If
 
