@@ -84,7 +84,7 @@ Public Class RDX_Utils
 
 
         Catch ex As Exception
-            txtValidation.Text &= "There was an exception that was caught..." & vbCrLf & ex.Message.ToString
+            txtValidation.Text &= "There was an exception that was caught..." & vbCrLf & ex.Message
             Try
                 ' The cast throws for any exception that is not an XmlSchemaException. The empty
                 ' Catch means a line number is added only for schema exceptions.
